@@ -1,0 +1,5 @@
+Option Explicit On
+
+Module VariableClsFind
+    Public OBJCdatos As New Cdatos.CDatos()
+End Module

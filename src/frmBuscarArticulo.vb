@@ -1,0 +1,180 @@
+Imports System.Windows.Forms
+Imports System.Data.OracleClient
+Public Class frmBuscarArticulo
+    Dim cnn As OracleConnection
+    Public m_TituloFormulario As String
+    Public m_Tablas As String = ""
+    Public m_Columnas As String = ""
+    Public m_Condicion As String = ""
+    Public m_Ordena As String = ""
+    Public m_Ancho As String = ""
+    Private m_strColumnas As String = ""
+    Private m_strAnchoColumnas() As Integer
+    Private m_strRetornoColumnas() As Boolean
+    Private m_strDatoRetorno() As String
+    Private m_Cancelo As Boolean
+    Dim Tempo As DataTable
+    Dim TempColum As DataRow
+
+    Property Tablas() As String
+        Get
+            Return m_Tablas
+        End Get
+        Set(ByVal Value As String)
+            m_Tablas = Value
+        End Set
+    End Property
+    Property Ordena() As String
+        Get
+            Return m_Ordena
+        End Get
+        Set(ByVal Value As String)
+            m_Ordena = Value
+        End Set
+    End Property
+    Property Columnas() As String
+        Get
+            Return m_Columnas
+        End Get
+        Set(ByVal Value As String)
+            m_Columnas = Value
+        End Set
+    End Property
+    Property Ancho() As String
+        Get
+            Return m_Ancho
+        End Get
+        Set(ByVal Value As String)
+            m_Ancho = Value
+        End Set
+    End Property
+    Property Condicion() As String
+        Get
+            Return m_Condicion
+        End Get
+        Set(ByVal Value As String)
+            m_Condicion = Value
+        End Set
+    End Property
+    Property Cancelo() As Boolean
+        Get
+            Return m_Cancelo
+        End Get
+        Set(ByVal Value As Boolean)
+            m_Cancelo = Value
+        End Set
+    End Property
+    Private Sub frmBuscarArticulo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        m_Cancelo = False
+        Me.Close()
+    End Sub
+
+    Private Sub frmBuscarArticulo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        m_Cancelo = True
+        ConsultaDatos()
+    End Sub
+    Public Sub AgregarColumna(ByVal NombreColumna As String, ByVal TituloColumna As String, ByVal AnchoColumna As Integer, ByVal PrimeraColumna As Boolean, ByVal Retorno As Boolean)
+        Dim i As Integer
+        i = 0
+        If PrimeraColumna = True Then
+            m_strColumnas = NombreColumna & " AS " & TituloColumna
+            ReDim Preserve m_strAnchoColumnas(1)
+            ReDim Preserve m_strRetornoColumnas(1)
+            m_strAnchoColumnas(0) = AnchoColumna
+            m_strRetornoColumnas(0) = Retorno
+        Else
+            i = i + 1
+            ReDim Preserve m_strAnchoColumnas(i)
+            ReDim Preserve m_strRetornoColumnas(i)
+            m_strColumnas = m_strColumnas & ", " & NombreColumna & " AS " & TituloColumna
+            m_strAnchoColumnas(i) = AnchoColumna
+            m_strRetornoColumnas(i) = Retorno
+        End If
+
+    End Sub
+    Private Sub ConsultaDatos()
+        Dim Consul As String = ""
+        Dim Ordena As String = ""
+        Try
+            If m_Condicion <> "" Then
+                Consul = " WHERE " & m_Condicion
+            Else
+                Consul = ""
+            End If
+            If m_Ordena <> "" Then
+                Ordena = " ORDER BY " & m_Ordena
+            Else
+                Ordena = ""
+            End If
+            cnn = New OracleConnection(VariableClsFind.OBJCdatos.cadenaconexion())
+            Dim cmdMyCommand As New OracleDataAdapter("SELECT " & m_Columnas & " FROM " & m_Tablas & Consul & Ordena, cnn)
+            Dim dtsMyDataSet As New DataSet
+            cmdMyCommand.Fill(dtsMyDataSet)
+
+            CrearTemporal()
+            For i As Integer = 0 To dtsMyDataSet.Tables(0).Rows.Count - 1
+                TempColum = Tempo.NewRow
+                TempColum("INV_CODIGO") = dtsMyDataSet.Tables(0).Rows(i)("INV_CODIGO").ToString
+                TempColum("COMPLETO") = dtsMyDataSet.Tables(0).Rows(i)("COMPLETO").ToString
+                TempColum("UNI_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("UNI_NOMBRE").ToString
+                TempColum("INV_PRECIO") = dtsMyDataSet.Tables(0).Rows(i)("INV_PRECIO").ToString
+                TempColum("INV_DISPONIBLE") = dtsMyDataSet.Tables(0).Rows(i)("INV_DISPONIBLE").ToString
+                TempColum("MAR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MAR_NOMBRE").ToString
+                TempColum("MOD_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MOD_NOMBRE").ToString
+                TempColum("OTR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("OTR_NOMBRE").ToString
+                TempColum("COL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("COL_NOMBRE").ToString
+                TempColum("TAL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("TAL_NOMBRE").ToString
+                TempColum("SELECCION") = False
+                Tempo.Rows.Add(TempColum)
+            Next
+        Catch error_Renamed As Exception
+            MsgBox(error_Renamed.Message)
+        End Try
+
+    End Sub
+    Public Function ObtenerValorRetorno() As ArrayList
+        Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
+        Dim listPos As New ArrayList
+
+        For i As Integer = 0 To GridView1.Columns.Count - 1
+            listPos.Add(dr(i).ToString)
+        Next
+
+        Return listPos
+    End Function
+    Private Sub CrearTemporal()
+        Dim Columns As DataColumnCollection
+        Tempo = New DataTable
+
+        Columns = Tempo.Columns
+        Columns.Add("INV_CODIGO", GetType(String))
+        Columns.Add("COMPLETO", GetType(String))
+        Columns.Add("UNI_NOMBRE", GetType(String))
+        Columns.Add("INV_PRECIO", GetType(Double))
+        Columns.Add("INV_DISPONIBLE", GetType(Double))
+        Columns.Add("MAR_NOMBRE", GetType(String))
+        Columns.Add("MOD_NOMBRE", GetType(String))
+        Columns.Add("OTR_NOMBRE", GetType(String))
+        Columns.Add("COL_NOMBRE", GetType(String))
+        Columns.Add("TAL_NOMBRE", GetType(String))
+
+        Columns.Add("SELECCION", System.Type.GetType("System.Boolean"))
+        Columns = Nothing
+        grdConsulta.DataSource = Tempo
+    End Sub
+
+    Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
+        m_Cancelo = False
+        Dispose()
+    End Sub
+
+    Private Sub grdConsulta_DoubleClick1(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdConsulta.DoubleClick
+        m_Cancelo = False
+        Me.Close()
+    End Sub
+
+    Private Sub btnAceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAceptar.Click
+        m_Cancelo = False
+        Me.Close()
+    End Sub
+End Class
