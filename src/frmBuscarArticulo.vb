@@ -65,7 +65,6 @@ Public Class frmBuscarArticulo
         End Set
     End Property
     Private Sub frmBuscarArticulo_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        m_Cancelo = False
         Me.Close()
     End Sub
 
@@ -77,7 +76,7 @@ Public Class frmBuscarArticulo
         Dim i As Integer
         i = 0
         If PrimeraColumna = True Then
-            m_strColumnas = NombreColumna & " AS " & TituloColumna
+            m_Columnas = NombreColumna & " AS " & TituloColumna
             ReDim Preserve m_strAnchoColumnas(1)
             ReDim Preserve m_strRetornoColumnas(1)
             m_strAnchoColumnas(0) = AnchoColumna
@@ -86,7 +85,7 @@ Public Class frmBuscarArticulo
             i = i + 1
             ReDim Preserve m_strAnchoColumnas(i)
             ReDim Preserve m_strRetornoColumnas(i)
-            m_strColumnas = m_strColumnas & ", " & NombreColumna & " AS " & TituloColumna
+            m_Columnas = m_Columnas & ", " & NombreColumna & " AS " & TituloColumna
             m_strAnchoColumnas(i) = AnchoColumna
             m_strRetornoColumnas(i) = Retorno
         End If
@@ -164,7 +163,6 @@ Public Class frmBuscarArticulo
     End Sub
 
     Private Sub btnSalir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalir.Click
-        m_Cancelo = False
         Dispose()
     End Sub
 

@@ -84,7 +84,7 @@ Public Class frmBusqueda
         Dim n As Integer = 0
 
         If PrimeraColumna Then
-            m_strColumnas = NombreColumna & " AS " & TituloColumna
+            m_Columnas = NombreColumna & " AS " & TituloColumna
             ReDim Preserve m_strAnchoColumnas(1)
             ReDim Preserve m_strRetornoColumnas(1)
             m_strAnchoColumnas(0) = AnchoColumna
@@ -95,7 +95,7 @@ Public Class frmBusqueda
             ReDim Preserve m_strAnchoColumnas(n)
             ReDim Preserve m_strRetornoColumnas(n)
 
-            m_strColumnas = m_strColumnas _
+            m_Columnas = m_Columnas _
                 & ", " & NombreColumna _
                 & " AS " & TituloColumna
 

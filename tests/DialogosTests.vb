@@ -20,15 +20,17 @@ Public Class DialogosTests
                                    Next
                                End Sub
         AddHandler dialogo.FormClosing, Sub() cerrado = True
-        AddHandler dialogo.Shown, Sub()
-                                      Try
-                                          usuario()
-                                          If Not cerrado Then Throw New InvalidOperationException("El dialogo sigue abierto")
-                                      Catch ex As Exception
-                                          fallo = ex
-                                          dialogo.Close()
-                                      End Try
-                                  End Sub
+        ' The user acts once the dialog's message loop runs.
+        AddHandler dialogo.Shown, Sub() dialogo.BeginInvoke(New MethodInvoker(
+            Sub()
+                Try
+                    usuario()
+                    If Not (cerrado OrElse dialogo.IsDisposed) Then Throw New InvalidOperationException("El dialogo sigue abierto")
+                Catch ex As Exception
+                    fallo = ex
+                    dialogo.Close()
+                End Try
+            End Sub))
         reloj.Start()
         dialogo.ShowDialog()
         reloj.Dispose()
@@ -78,6 +80,34 @@ Public Class DialogosTests
     Public Sub Busqueda_Salir_DejaCanceloEnTrue()
         Dim f As New frmBusqueda With {.Tablas = "inventario", .Columnas = "inv_codigo"}
         Mostrar(f, Sub() Pulsar(f, "Salir"))
+        Assert.True(f.Cancelo)
+    End Sub
+
+    <Fact>
+    Public Sub Busqueda_AgregarColumna_DaLasColumnasListadasYDevueltas()
+        Dim f As New frmBusqueda With {.Tablas = "inventario", .Condicion = "inv_codigo = 'A003'"}
+        f.AgregarColumna("inv_codigo", "codigo", 80, True, True)
+        f.AgregarColumna("mar_nombre", "marca", 100, False, True)
+        Mostrar(f, Sub() Pulsar(f, "Seleccionar"))
+        Assert.Equal({"codigo", "marca"}, f.GridView1.Columns.Select(Function(c) c.FieldName))
+        Assert.Equal({"A003", "Andes"}, f.ObtenerValorRetorno().Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub BuscarArticulo_AgregarColumna()
+        Dim f As New frmBuscarArticulo With {.Tablas = "inventario", .Condicion = "inv_codigo = 'A004'"}
+        f.AgregarColumna("inv_codigo", "inv_codigo", 80, True, True)
+        For Each campo As String In {"completo", "uni_nombre", "inv_precio", "inv_disponible", "mar_nombre", "mod_nombre", "otr_nombre", "col_nombre", "tal_nombre"}
+            f.AgregarColumna(campo, campo, 80, False, True)
+        Next
+        Mostrar(f, Sub() f.btnAceptar.PerformClick())
+        Assert.Equal("A004", f.ObtenerValorRetorno()(0))
+    End Sub
+
+    <Fact>
+    Public Sub BuscarArticulo_Cancelar_DejaCanceloEnTrue()
+        Dim f As New frmBuscarArticulo With {.Tablas = "inventario", .Columnas = "*"}
+        Mostrar(f, Sub() f.btnSalir.PerformClick())
         Assert.True(f.Cancelo)
     End Sub
 
