@@ -134,6 +134,7 @@ Public Class frmBuscarArticulo
     Public Function ObtenerValorRetorno() As ArrayList
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim listPos As New ArrayList
+        If dr Is Nothing Then Return listPos
 
         For i As Integer = 0 To GridView1.Columns.Count - 1
             listPos.Add(dr(i).ToString)

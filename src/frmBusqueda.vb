@@ -152,6 +152,7 @@ Public Class frmBusqueda
         Dim n As Integer
 
         Dim amiArray As New ArrayList    ' Declare a new ArrayList.
+        If dr Is Nothing Then Return amiArray
 
         For n = 0 To GridView1.Columns.Count - 1
             amiArray.Add(dr.Item(n).ToString())   ' Add a string.

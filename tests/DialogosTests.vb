@@ -94,6 +94,16 @@ Public Class DialogosTests
     End Sub
 
     <Fact>
+    Public Sub SinFilas_ElegirDaUnaListaVacia()
+        Dim b As New frmBusqueda With {.Tablas = "inventario", .Columnas = "inv_codigo", .Condicion = "1 = 0"}
+        Mostrar(b, Sub() Pulsar(b, "Seleccionar"))
+        Assert.Empty(b.ObtenerValorRetorno())
+        Dim a As New frmBuscarArticulo With {.Tablas = "inventario", .Columnas = "*", .Condicion = "1 = 0"}
+        Mostrar(a, Sub() a.btnAceptar.PerformClick())
+        Assert.Empty(a.ObtenerValorRetorno())
+    End Sub
+
+    <Fact>
     Public Sub BuscarArticulo_AgregarColumna()
         Dim f As New frmBuscarArticulo With {.Tablas = "inventario", .Condicion = "inv_codigo = 'A004'"}
         f.AgregarColumna("inv_codigo", "inv_codigo", 80, True, True)
