@@ -116,8 +116,8 @@ Public Class frmBuscarArticulo
                 TempColum("INV_CODIGO") = dtsMyDataSet.Tables(0).Rows(i)("INV_CODIGO").ToString
                 TempColum("COMPLETO") = dtsMyDataSet.Tables(0).Rows(i)("COMPLETO").ToString
                 TempColum("UNI_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("UNI_NOMBRE").ToString
-                TempColum("INV_PRECIO") = dtsMyDataSet.Tables(0).Rows(i)("INV_PRECIO").ToString
-                TempColum("INV_DISPONIBLE") = dtsMyDataSet.Tables(0).Rows(i)("INV_DISPONIBLE").ToString
+                TempColum("INV_PRECIO") = dtsMyDataSet.Tables(0).Rows(i)("INV_PRECIO")
+                TempColum("INV_DISPONIBLE") = dtsMyDataSet.Tables(0).Rows(i)("INV_DISPONIBLE")
                 TempColum("MAR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MAR_NOMBRE").ToString
                 TempColum("MOD_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MOD_NOMBRE").ToString
                 TempColum("OTR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("OTR_NOMBRE").ToString

@@ -16,4 +16,5 @@ INSERT INTO inventario VALUES
     ('A001', 'Camisa manga larga', 'UND', 25.50, 12, 'Norte', 'Clasica', 'Algodon', 'Blanco', 'M'),
     ('A002', 'Pantalon de vestir', 'UND', 40.00, 5, 'Norte', 'Recto', 'Lino', 'Negro', '32'),
     ('A003', 'Zapato de cuero', 'PAR', 65.90, 3, 'Andes', 'Oxford', 'Cuero', 'Cafe', '41'),
-    ('A004', 'Calcetines', 'PAR', 3.75, 40, 'Sur', 'Basico', 'Algodon', 'Gris', 'U');
+    ('A004', 'Calcetines', 'PAR', 3.75, 40, 'Sur', 'Basico', 'Algodon', 'Gris', 'U'),
+    ('A005', 'Bufanda', 'UND', NULL, NULL, 'Sur', 'Basico', 'Lana', 'Rojo', 'U');

@@ -125,7 +125,7 @@ Public Class DialogosTests
     Public Sub BuscarArticulo_ListaLosArticulos_YAceptarDevuelveElEnfocado()
         Dim f As New frmBuscarArticulo With {.Tablas = "inventario", .Columnas = "*", .Ordena = "inv_codigo"}
         Mostrar(f, Sub()
-                       Assert.Equal({"A001", "A002", "A003", "A004"}, Listadas(f.GridView1))
+                       Assert.Equal({"A001", "A002", "A003", "A004", "A005"}, Listadas(f.GridView1))
                        f.GridView1.FocusedRowHandle = 2
                        f.btnAceptar.PerformClick()
                    End Sub)
