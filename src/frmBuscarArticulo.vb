@@ -73,9 +73,9 @@ Public Class frmBuscarArticulo
         ConsultaDatos()
     End Sub
     Public Sub AgregarColumna(ByVal NombreColumna As String, ByVal TituloColumna As String, ByVal AnchoColumna As Integer, ByVal PrimeraColumna As Boolean, ByVal Retorno As Boolean)
-        Dim i As Integer
-        i = 0
+        Static i As Integer
         If PrimeraColumna = True Then
+            i = 0
             m_Columnas = NombreColumna & " AS " & TituloColumna
             ReDim Preserve m_strAnchoColumnas(1)
             ReDim Preserve m_strRetornoColumnas(1)

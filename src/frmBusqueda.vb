@@ -81,9 +81,10 @@ Public Class frmBusqueda
                                 ByVal PrimeraColumna As Boolean, _
                                 ByVal Retorno As Boolean)
 
-        Dim n As Integer = 0
+        Static n As Integer
 
         If PrimeraColumna Then
+            n = 0
             m_Columnas = NombreColumna & " AS " & TituloColumna
             ReDim Preserve m_strAnchoColumnas(1)
             ReDim Preserve m_strRetornoColumnas(1)
