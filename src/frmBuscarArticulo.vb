@@ -167,7 +167,7 @@ Public Class frmBuscarArticulo
         Dispose()
     End Sub
 
-    Private Sub grdConsulta_DoubleClick1(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdConsulta.DoubleClick
+    Private Sub grdConsulta_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdConsulta.DoubleClick
         m_Cancelo = False
         Me.Close()
     End Sub

@@ -70,7 +70,7 @@ Public Class frmBusqueda
             m_Cancelo = Value
         End Set
     End Property
-    Private Sub frmConsulta_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmBusqueda_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_Cancelo = True
         ConsultaDatos()
     End Sub
