@@ -126,8 +126,8 @@ Public Class frmBuscarArticulo
                 TempColum("SELECCION") = False
                 Tempo.Rows.Add(TempColum)
             Next
-        Catch error_Renamed As Exception
-            MsgBox(error_Renamed.Message)
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
