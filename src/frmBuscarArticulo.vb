@@ -92,23 +92,23 @@ Public Class frmBuscarArticulo
 
     End Sub
     Private Sub ConsultaDatos()
-        Dim Consul As String = ""
-        Dim Ordena As String = ""
+        Dim strWhere As String = ""
+        Dim strOrder As String = ""
         Try
             If m_Condicion <> "" Then
-                Consul = " WHERE " & m_Condicion
+                strWhere = " WHERE " & m_Condicion
             Else
-                Consul = ""
+                strWhere = ""
             End If
             If m_Ordena <> "" Then
-                Ordena = " ORDER BY " & m_Ordena
+                strOrder = " ORDER BY " & m_Ordena
             Else
-                Ordena = ""
+                strOrder = ""
             End If
             cnn = New OracleConnection(VariableClsFind.OBJCdatos.cadenaconexion())
-            Dim cmdMyCommand As New OracleDataAdapter("SELECT " & m_Columnas & " FROM " & m_Tablas & Consul & Ordena, cnn)
+            Dim da As New OracleDataAdapter("SELECT " & m_Columnas & " FROM " & m_Tablas & strWhere & strOrder, cnn)
             Dim dtsMyDataSet As New DataSet
-            cmdMyCommand.Fill(dtsMyDataSet)
+            da.Fill(dtsMyDataSet)
 
             CrearTemporal()
             For i As Integer = 0 To dtsMyDataSet.Tables(0).Rows.Count - 1
