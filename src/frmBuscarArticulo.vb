@@ -14,7 +14,7 @@ Public Class frmBuscarArticulo
     Private m_strDatoRetorno() As String
     Private m_Cancelo As Boolean
     Dim Tempo As DataTable
-    Dim TempColum As DataRow
+    Dim TempFila As DataRow
 
     Property Tablas() As String
         Get
@@ -112,19 +112,19 @@ Public Class frmBuscarArticulo
 
             CrearTemporal()
             For i As Integer = 0 To dtsMyDataSet.Tables(0).Rows.Count - 1
-                TempColum = Tempo.NewRow
-                TempColum("INV_CODIGO") = dtsMyDataSet.Tables(0).Rows(i)("INV_CODIGO").ToString
-                TempColum("COMPLETO") = dtsMyDataSet.Tables(0).Rows(i)("COMPLETO").ToString
-                TempColum("UNI_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("UNI_NOMBRE").ToString
-                TempColum("INV_PRECIO") = dtsMyDataSet.Tables(0).Rows(i)("INV_PRECIO")
-                TempColum("INV_DISPONIBLE") = dtsMyDataSet.Tables(0).Rows(i)("INV_DISPONIBLE")
-                TempColum("MAR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MAR_NOMBRE").ToString
-                TempColum("MOD_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MOD_NOMBRE").ToString
-                TempColum("OTR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("OTR_NOMBRE").ToString
-                TempColum("COL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("COL_NOMBRE").ToString
-                TempColum("TAL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("TAL_NOMBRE").ToString
-                TempColum("SELECCION") = False
-                Tempo.Rows.Add(TempColum)
+                TempFila = Tempo.NewRow
+                TempFila("INV_CODIGO") = dtsMyDataSet.Tables(0).Rows(i)("INV_CODIGO").ToString
+                TempFila("COMPLETO") = dtsMyDataSet.Tables(0).Rows(i)("COMPLETO").ToString
+                TempFila("UNI_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("UNI_NOMBRE").ToString
+                TempFila("INV_PRECIO") = dtsMyDataSet.Tables(0).Rows(i)("INV_PRECIO")
+                TempFila("INV_DISPONIBLE") = dtsMyDataSet.Tables(0).Rows(i)("INV_DISPONIBLE")
+                TempFila("MAR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MAR_NOMBRE").ToString
+                TempFila("MOD_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("MOD_NOMBRE").ToString
+                TempFila("OTR_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("OTR_NOMBRE").ToString
+                TempFila("COL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("COL_NOMBRE").ToString
+                TempFila("TAL_NOMBRE") = dtsMyDataSet.Tables(0).Rows(i)("TAL_NOMBRE").ToString
+                TempFila("SELECCION") = False
+                Tempo.Rows.Add(TempFila)
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
