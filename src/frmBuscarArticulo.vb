@@ -9,8 +9,8 @@ Public Class frmBuscarArticulo
     Public m_Ordena As String = ""
     Public m_Ancho As String = ""
     Private m_strColumnas As String = ""
-    Private m_strAnchoColumnas() As Integer
-    Private m_strRetornoColumnas() As Boolean
+    Private m_AnchoColumnas() As Integer
+    Private m_RetornoColumnas() As Boolean
     Private m_strDatoRetorno() As String
     Private m_Cancelo As Boolean
     Dim Tempo As DataTable
@@ -77,17 +77,17 @@ Public Class frmBuscarArticulo
         If PrimeraColumna = True Then
             i = 0
             m_Columnas = NombreColumna & " AS " & TituloColumna
-            ReDim Preserve m_strAnchoColumnas(1)
-            ReDim Preserve m_strRetornoColumnas(1)
-            m_strAnchoColumnas(0) = AnchoColumna
-            m_strRetornoColumnas(0) = Retorno
+            ReDim Preserve m_AnchoColumnas(1)
+            ReDim Preserve m_RetornoColumnas(1)
+            m_AnchoColumnas(0) = AnchoColumna
+            m_RetornoColumnas(0) = Retorno
         Else
             i = i + 1
-            ReDim Preserve m_strAnchoColumnas(i)
-            ReDim Preserve m_strRetornoColumnas(i)
+            ReDim Preserve m_AnchoColumnas(i)
+            ReDim Preserve m_RetornoColumnas(i)
             m_Columnas = m_Columnas & ", " & NombreColumna & " AS " & TituloColumna
-            m_strAnchoColumnas(i) = AnchoColumna
-            m_strRetornoColumnas(i) = Retorno
+            m_AnchoColumnas(i) = AnchoColumna
+            m_RetornoColumnas(i) = Retorno
         End If
 
     End Sub

@@ -17,8 +17,8 @@ Public Class frmBusqueda
     Public m_Ancho As String = ""
 
     Private m_strColumnas As String = ""
-    Private m_strAnchoColumnas() As Integer
-    Private m_strRetornoColumnas() As Boolean
+    Private m_AnchoColumnas() As Integer
+    Private m_RetornoColumnas() As Boolean
     Private m_strDatoRetorno() As String
     Private m_Cancelo As Boolean
 
@@ -86,22 +86,22 @@ Public Class frmBusqueda
         If PrimeraColumna Then
             n = 0
             m_Columnas = NombreColumna & " AS " & TituloColumna
-            ReDim Preserve m_strAnchoColumnas(1)
-            ReDim Preserve m_strRetornoColumnas(1)
-            m_strAnchoColumnas(0) = AnchoColumna
-            m_strRetornoColumnas(0) = Retorno
+            ReDim Preserve m_AnchoColumnas(1)
+            ReDim Preserve m_RetornoColumnas(1)
+            m_AnchoColumnas(0) = AnchoColumna
+            m_RetornoColumnas(0) = Retorno
         Else
             n += 1
 
-            ReDim Preserve m_strAnchoColumnas(n)
-            ReDim Preserve m_strRetornoColumnas(n)
+            ReDim Preserve m_AnchoColumnas(n)
+            ReDim Preserve m_RetornoColumnas(n)
 
             m_Columnas = m_Columnas _
                 & ", " & NombreColumna _
                 & " AS " & TituloColumna
 
-            m_strAnchoColumnas(n) = AnchoColumna
-            m_strRetornoColumnas(n) = Retorno
+            m_AnchoColumnas(n) = AnchoColumna
+            m_RetornoColumnas(n) = Retorno
         End If
 
 
