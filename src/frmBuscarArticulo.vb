@@ -133,14 +133,14 @@ Public Class frmBuscarArticulo
     End Sub
     Public Function ObtenerValorRetorno() As ArrayList
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
-        Dim listPos As New ArrayList
-        If dr Is Nothing Then Return listPos
+        Dim valores As New ArrayList
+        If dr Is Nothing Then Return valores
 
         For i As Integer = 0 To GridView1.Columns.Count - 1
-            listPos.Add(dr(i).ToString)
+            valores.Add(dr(i).ToString)
         Next
 
-        Return listPos
+        Return valores
     End Function
     Private Sub CrearTemporal()
         Dim Columns As DataColumnCollection

@@ -152,14 +152,14 @@ Public Class frmBusqueda
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.FocusedRowHandle)
         Dim n As Integer
 
-        Dim amiArray As New ArrayList    ' Declare a new ArrayList.
-        If dr Is Nothing Then Return amiArray
+        Dim valores As New ArrayList    ' Declare a new ArrayList.
+        If dr Is Nothing Then Return valores
 
         For n = 0 To GridView1.Columns.Count - 1
-            amiArray.Add(dr.Item(n).ToString())   ' Add a string.
+            valores.Add(dr.Item(n).ToString())   ' Add a string.
         Next n
 
-        Return amiArray
+        Return valores
     End Function
 
     Private Sub btnSalir_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSalir.ItemClick
